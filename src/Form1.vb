@@ -632,9 +632,8 @@ Public Class Form1
     ''' page from the same site inside the form.
     ''' </summary>
     Private Sub LinkLabel1_LinkClicked(sender As Object, e As LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
-        Dim str As String = "http://www.vendor.example"
         ' In .NET Framework this overload hands the address to the shell, which opens it in the
         ' user's default browser instead of treating it as a program path.
-        Process.Start(str)
+        Process.Start("http://www.vendor.example")
     End Sub
 End Class
